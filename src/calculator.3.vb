@@ -17,8 +17,8 @@ Partial Public Class calculator
         Else
             My.Settings.val1 = Val(TextBox1.Text)
         End If
-        ' After an equals result, this handler carries the result into TextBox1 and returns before
-        ' setting an operator or re-enabling the buttons.
+        ' After an equals result, the result is carried into TextBox1 and execution continues, so
+        ' the new operator is still applied.
         If My.Settings.eq = True Then
             My.Settings.eq = False
             TextBox1.Text = TextBox3.Text
@@ -27,7 +27,6 @@ Partial Public Class calculator
             My.Settings.val1 = Val(TextBox3.Text)
             My.Settings.val2 = 0
             sym.Text = ""
-            Exit Sub
         End If
         ' A pending operation is evaluated before the new operator takes over, so operations chain
         ' left to right. For example, 5 + 3 followed by this handler puts 8 in TextBox1 and logs
@@ -223,10 +222,7 @@ Partial Public Class calculator
             My.Settings.val2 = 0
             sym.Text = ""
         End If
-        ' Unlike the other two handlers, this also requires TextBox2 to differ from "0". With a
-        ' second operand of exactly "0", the pending operation is not evaluated here, and the
-        ' operator is simply switched to division further down.
-        If My.Settings.lbl2 = True And TextBox2.Text <> "0" And TextBox2.Text <> "" Then
+        If My.Settings.lbl2 = True And TextBox2.Text <> "" Then
             My.Settings.val1 = Val(TextBox1.Text)
             My.Settings.val2 = Val(TextBox2.Text)
             result = My.Settings.val1 ' DEBUG!

@@ -267,7 +267,7 @@ Final:
     ''' </summary>
     Private Sub pi2()
         If My.Settings.eq Then
-            TextBox1.Text = "1,5707963267948966192313216916398"
+            TextBox1.Text = "1.5707963267948966192313216916398"
             My.Settings.val2 = 0
             TextBox2.Text = ""
             sym.Text = ""
@@ -277,17 +277,17 @@ Final:
             My.Settings.lbl2 = False
         End If
         If My.Settings.lbl1 Then
-            TextBox1.Text = "1,5707963267948966192313216916398"
+            TextBox1.Text = "1.5707963267948966192313216916398"
         End If
         If My.Settings.lbl2 Then
-            TextBox2.Text = "1,5707963267948966192313216916398"
+            TextBox2.Text = "1.5707963267948966192313216916398"
         End If
 
     End Sub
 
     Private Sub pi3()
         If My.Settings.eq Then
-            TextBox1.Text = "1,0471975511965977461542144610932"
+            TextBox1.Text = "1.0471975511965977461542144610932"
             My.Settings.val2 = 0
             TextBox2.Text = ""
             sym.Text = ""
@@ -297,16 +297,16 @@ Final:
             My.Settings.lbl2 = False
         End If
         If My.Settings.lbl1 Then
-            TextBox1.Text = "1,0471975511965977461542144610932"
+            TextBox1.Text = "1.0471975511965977461542144610932"
         End If
         If My.Settings.lbl2 Then
-            TextBox2.Text = "1,0471975511965977461542144610932"
+            TextBox2.Text = "1.0471975511965977461542144610932"
         End If
     End Sub
 
     Private Sub pi4()
         If My.Settings.eq Then
-            TextBox1.Text = "0,78539816339744830961566084581988"
+            TextBox1.Text = "0.78539816339744830961566084581988"
             My.Settings.val2 = 0
             TextBox2.Text = ""
             sym.Text = ""
@@ -316,16 +316,16 @@ Final:
             My.Settings.lbl2 = False
         End If
         If My.Settings.lbl1 Then
-            TextBox1.Text = "0,78539816339744830961566084581988"
+            TextBox1.Text = "0.78539816339744830961566084581988"
         End If
         If My.Settings.lbl2 Then
-            TextBox2.Text = "0,78539816339744830961566084581988"
+            TextBox2.Text = "0.78539816339744830961566084581988"
         End If
     End Sub
 
     Private Sub pi6()
         If My.Settings.eq Then
-            TextBox1.Text = "0,52359877559829887307710723054658"
+            TextBox1.Text = "0.52359877559829887307710723054658"
             My.Settings.val2 = 0
             TextBox2.Text = ""
             sym.Text = ""
@@ -335,16 +335,16 @@ Final:
             My.Settings.lbl2 = False
         End If
         If My.Settings.lbl1 Then
-            TextBox1.Text = "0,52359877559829887307710723054658"
+            TextBox1.Text = "0.52359877559829887307710723054658"
         End If
         If My.Settings.lbl2 Then
-            TextBox2.Text = "0,52359877559829887307710723054658"
+            TextBox2.Text = "0.52359877559829887307710723054658"
         End If
     End Sub
 
     Private Sub pi1()
         If My.Settings.eq Then
-            TextBox1.Text = "3,1415926535897932384626433832795"
+            TextBox1.Text = "3.1415926535897932384626433832795"
             My.Settings.val2 = 0
             TextBox2.Text = ""
             sym.Text = ""
@@ -354,10 +354,10 @@ Final:
             My.Settings.lbl2 = False
         End If
         If My.Settings.lbl1 Then
-            TextBox1.Text = "3,1415926535897932384626433832795"
+            TextBox1.Text = "3.1415926535897932384626433832795"
         End If
         If My.Settings.lbl2 Then
-            TextBox2.Text = "3,1415926535897932384626433832795"
+            TextBox2.Text = "3.1415926535897932384626433832795"
         End If
     End Sub
     ''' <summary>

@@ -438,6 +438,56 @@ Partial Public Class calculator
         ' on a later save. Without it the wizard could run again on the next start.
         My.Settings.Save()
     End Sub
+    ''' <summary>
+    ''' The update check: TXT reads the newest version number, published as text at UpdateUrl. ask
+    ''' is False for the check at start, which tells only of a newer version, and True for the
+    ''' check on demand, which also tells when there is none and when the address gives no answer.
+    ''' </summary>
+    Private ask As Boolean
+    Private Sub NoPrompt()
+        ask = False
+        TXT.RunWorkerAsync()
+    End Sub
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        If Not TXT.IsBusy Then
+            ask = True
+            TXT.RunWorkerAsync()
+        End If
+    End Sub
+    Private Sub TXT_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles TXT.DoWork
+        Using client As New System.Net.WebClient()
+            e.Result = client.DownloadString(My.Settings.UpdateUrl).Trim()
+        End Using
+    End Sub
+    Private Sub TXT_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles TXT.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            If ask Then
+                If My.Settings.Language = "English" Then
+                    MsgBox("Cannot reach the update server", MsgBoxStyle.Critical)
+                ElseIf My.Settings.Language = "French" Then
+                    MsgBox("Impossible de joindre le serveur de mise à jour", MsgBoxStyle.Critical)
+                ElseIf My.Settings.Language = "Norsk" Then
+                    MsgBox("Kan ikke nå oppdateringsserveren", MsgBoxStyle.Critical)
+                End If
+            End If
+        ElseIf e.Result <> My.Settings.Version Then
+            If My.Settings.Language = "English" Then
+                MsgBox("Version " & e.Result & " is available!", MsgBoxStyle.Information)
+            ElseIf My.Settings.Language = "French" Then
+                MsgBox("La version " & e.Result & " est disponible!", MsgBoxStyle.Information)
+            ElseIf My.Settings.Language = "Norsk" Then
+                MsgBox("Versjon " & e.Result & " er tilgjengelig!", MsgBoxStyle.Information)
+            End If
+        ElseIf ask Then
+            If My.Settings.Language = "English" Then
+                MsgBox("You have the newest version", MsgBoxStyle.Information)
+            ElseIf My.Settings.Language = "French" Then
+                MsgBox("Vous avez la dernière version", MsgBoxStyle.Information)
+            ElseIf My.Settings.Language = "Norsk" Then
+                MsgBox("Du har den nyeste versjonen", MsgBoxStyle.Information)
+            End If
+        End If
+    End Sub
     Private Sub Button34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
         del()
     End Sub

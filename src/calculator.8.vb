@@ -130,8 +130,8 @@ Partial Public Class calculator
     End Sub
 
     Private Sub StandartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles scientific.Click
-        ' At width 864 the switch is skipped and sta keeps its value.
-        If Me.Width <> 864 Then
+        ' At width 865, with the variables panel open, the switch is skipped and sta keeps its value.
+        If Me.Width <> 865 Then
             sta = False
             standard.Checked = False
             scientific.Checked = True
@@ -222,8 +222,6 @@ Partial Public Class calculator
     Private Sub EmptyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmptyToolStripMenuItem.Click
         Try
             If My.Settings.SaveLog = True Then
-                ' If SaveLog is on and saved is already True, the file is not read and the log
-                ' text stays as it was.
                 If saved = False Then
                     If My.Settings.Language = "English" Then
                         Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
@@ -250,13 +248,13 @@ Partial Public Class calculator
                                 'do nothing
                         End Select
                     End If
-                    ' A slot that still shows its placeholder text is read as a path, fails, and
-                    ' lands in the Catch below.
-                    TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem.Text)
-                    log = TextBox4.Text
-                    ' The box now matches the file, so no save prompt is needed until it changes.
-                    saved = True
                 End If
+                ' A slot that still shows its placeholder text is read as a path, fails, and
+                ' lands in the Catch below.
+                TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem.Text)
+                log = TextBox4.Text
+                ' The box now matches the file, so no save prompt is needed until it changes.
+                saved = True
             Else
                 TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem.Text)
                 log = TextBox4.Text
@@ -304,10 +302,10 @@ Partial Public Class calculator
                                 'do nothing
                         End Select
                     End If
-                    TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem1.Text)
-                    log = TextBox4.Text
-                    saved = True
                 End If
+                TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem1.Text)
+                log = TextBox4.Text
+                saved = True
             Else
                 TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem1.Text)
                 log = TextBox4.Text
@@ -360,10 +358,10 @@ Partial Public Class calculator
                                 'do nothing
                         End Select
                     End If
-                    TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem2.Text)
-                    log = TextBox4.Text
-                    saved = True
                 End If
+                TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem2.Text)
+                log = TextBox4.Text
+                saved = True
             Else
                 TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem2.Text)
                 log = TextBox4.Text

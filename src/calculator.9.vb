@@ -33,12 +33,12 @@ Partial Public Class calculator
                                 End
                         End Select
                     End If
-                    ' The loaded text replaces the log and counts as saved, which clears the "(*)"
-                    ' from the title on the next tick.
-                    TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem3.Text)
-                    log = TextBox4.Text
-                    saved = True
                 End If
+                ' The loaded text replaces the log and counts as saved, which clears the "(*)"
+                ' from the title on the next tick.
+                TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem3.Text)
+                log = TextBox4.Text
+                saved = True
             Else TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem3.Text)
                 log = TextBox4.Text
                 saved = True
@@ -55,7 +55,7 @@ Partial Public Class calculator
         EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem1.Text
         EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem.Text
         EmptyToolStripMenuItem.Text = path
-        selpath = EmptyToolStripMenuItem3.Text
+        selpath = path
     End Sub
 
     Private Sub EmptyToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles EmptyToolStripMenuItem4.Click
@@ -83,10 +83,10 @@ Partial Public Class calculator
                                 End
                         End Select
                     End If
-                    TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem4.Text)
-                    log = TextBox4.Text
-                    saved = True
                 End If
+                TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem4.Text)
+                log = TextBox4.Text
+                saved = True
             Else
                 TextBox4.Text = My.Computer.FileSystem.ReadAllText(EmptyToolStripMenuItem4.Text)
                 log = TextBox4.Text
@@ -104,7 +104,7 @@ Partial Public Class calculator
         EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem1.Text
         EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem.Text
         EmptyToolStripMenuItem.Text = path
-        selpath = EmptyToolStripMenuItem4.Text
+        selpath = path
     End Sub
     ''' <summary>
     ''' Resets all five recent slots to the placeholder text of the current language. If the

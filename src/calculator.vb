@@ -36,14 +36,6 @@ Partial Public Class calculator
     Private sta As Boolean = False
 
     ''' <summary>
-    ''' Win32 HideCaret acts on the window handle passed in and only affects a caret owned by the
-    ''' calling thread, so call it from the UI thread with the control's Handle. Hiding is
-    ''' cumulative: each successful call needs a matching ShowCaret before the caret shows again.
-    ''' The result is nonzero on success and zero on failure.
-    ''' </summary>
-    Private Declare Function HideCaret Lib "user32" (ByVal hWnd As IntPtr) As Integer
-
-    ''' <summary>
     ''' InitializeComponent must run first. Until it does, every control field is Nothing and no
     ''' Handles-clause handler is attached.
     ''' </summary>
