@@ -325,6 +325,7 @@ Partial Public Class calculator
         Root.Label1.Text = "Velg Din Verdi"
         Root.Button2.Text = "Avbryt"
         Var.Text = "Velg Din Verdi"
+        Var.Label1.Text = "Velg Din Verdi"
         Var.Button2.Text = "Avbryt"
         ClearLogToolStripMenuItem.Text = "Fjern Logg"
         ShowHideLogToolStripMenuItem.Text = "Vis/Skjul Logg"

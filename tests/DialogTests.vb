@@ -57,14 +57,11 @@ Public Class DialogTests
 
     <Test>
     Public Sub RootOfNegativeNumberIsRefusedWithoutDialog()
-        Messages.Clear()
         Press("5")
         Calc().Button33.PerformClick()
         OnDialog = Sub(f) f.Close()
         Calc().Button32.PerformClick()
-        Dim opened = OnDialog Is Nothing
-        OnDialog = Nothing
-        Assert.IsFalse(opened)
+        Assert.IsNotNull(OnDialog)
         Assert.AreEqual({"Cannot apply root of negative number"}, Messages)
         Assert.AreEqual("-5", Calc().TextBox1.Text)
     End Sub
@@ -137,19 +134,13 @@ Public Class DialogTests
     Public Sub LanguageSetsEveryWindowCaption()
         Dim v = My.Settings.Version
         Dim f = My.MyProject.Forms
+        Calc().French()
         Calc().Norsk()
-        Assert.AreEqual({"ZenvaVel Kalkulator " & v, "Instillinger", "ZenvaVel Enhet Konverter", "ZenvaVel Kalkulator Hjelp", "Om ZenvaVel Kalkulator " & v, "Velg Din Verdi", "Velg Din Verdi", "Velg Din Verdi"},
-                        {Calc().Text, f.Options.Text, f.Unicon.Text, f.Help.Text, f.About.Text, f.Power.Text, f.Root.Text, f.Var.Text})
+        Assert.AreEqual({"ZenvaVel Kalkulator " & v, "Instillinger", "ZenvaVel Enhet Konverter", "ZenvaVel Kalkulator Hjelp", "Om ZenvaVel Kalkulator " & v, "Velg Din Verdi", "Velg Din Verdi", "Velg Din Verdi", "Velg Din Verdi"},
+                        {Calc().Text, f.Options.Text, f.Unicon.Text, f.Help.Text, f.About.Text, f.Power.Text, f.Root.Text, f.Var.Text, f.Var.Label1.Text})
         Calc().English()
         Assert.AreEqual({"ZalvaTix " & v, "-Options-", "ZenvaVel Unit Converter", "ZalvaTix Help", "About ZalvaTix " & v, "-Select Your Value-", "-Select Your Value-", "-Select Your Value-"},
                         {Calc().Text, f.Options.Text, f.Unicon.Text, f.Help.Text, f.About.Text, f.Power.Text, f.Root.Text, f.Var.Text})
-    End Sub
-
-    <Test>
-    Public Sub NorskRelabelsTheVarDialog()
-        Calc().French()
-        Calc().Norsk()
-        Assert.AreEqual(My.MyProject.Forms.Power.Label1.Text, My.MyProject.Forms.Var.Label1.Text)
     End Sub
 
     <Test>
@@ -190,7 +181,6 @@ Public Class DialogTests
 
     <Test>
     Public Sub UniconWithoutNumberSendsNothing()
-        Messages.Clear()
         Dim memShown = Calc().TextBox5.Text
         For Each value In {"", "abc"}
             Dim u = OpenUnicon("Length", "km", "m", value)
