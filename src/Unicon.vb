@@ -207,6 +207,17 @@ Public Class Unicon
    End Sub
 
    ''' <summary>
+   ''' Closing by hand only hides the window: the default instance stays, and with it the captions
+   ''' of the language the calculator last applied.
+   ''' </summary>
+   Private Sub Unicon_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+      If e.CloseReason = CloseReason.UserClosing Then
+         e.Cancel = True
+         Me.Hide()
+      End If
+   End Sub
+
+   ''' <summary>
    ''' Swaps the two selected units; the value stays, and the result follows the new units.
    ''' </summary>
    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -738,108 +738,108 @@ Partial Class calculator
         Me.GroupBox1.Controls.Add(Me.Button9)
         Me.GroupBox1.Controls.Add(Me.Button8)
         Me.GroupBox1.Controls.Add(Me.Button7)
-        Me.GroupBox1.Location = New System.Drawing.Point(6, 126)
+        Me.GroupBox1.Location = New System.Drawing.Point(6, 128)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(130, 154)
+        Me.GroupBox1.Size = New System.Drawing.Size(130, 182)
         Me.GroupBox1.TabIndex = 1
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Numbers"
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(86, 118)
+        Me.Button11.Location = New System.Drawing.Point(86, 138)
         Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(36, 30)
+        Me.Button11.Size = New System.Drawing.Size(36, 34)
         Me.Button11.TabIndex = 10
         Me.Button11.Text = "."
         Me.Button11.UseVisualStyleBackColor = True
         '
         'Button10
         '
-        Me.Button10.Location = New System.Drawing.Point(6, 118)
+        Me.Button10.Location = New System.Drawing.Point(6, 138)
         Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(76, 30)
+        Me.Button10.Size = New System.Drawing.Size(76, 34)
         Me.Button10.TabIndex = 9
         Me.Button10.Text = "0"
         Me.Button10.UseVisualStyleBackColor = True
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(86, 84)
+        Me.Button3.Location = New System.Drawing.Point(86, 98)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(36, 30)
+        Me.Button3.Size = New System.Drawing.Size(36, 34)
         Me.Button3.TabIndex = 8
         Me.Button3.Text = "3"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(46, 84)
+        Me.Button2.Location = New System.Drawing.Point(46, 98)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(36, 30)
+        Me.Button2.Size = New System.Drawing.Size(36, 34)
         Me.Button2.TabIndex = 7
         Me.Button2.Text = "2"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(6, 84)
+        Me.Button1.Location = New System.Drawing.Point(6, 98)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(36, 30)
+        Me.Button1.Size = New System.Drawing.Size(36, 34)
         Me.Button1.TabIndex = 6
         Me.Button1.Text = "1"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(86, 50)
+        Me.Button6.Location = New System.Drawing.Point(86, 58)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(36, 30)
+        Me.Button6.Size = New System.Drawing.Size(36, 34)
         Me.Button6.TabIndex = 5
         Me.Button6.Text = "6"
         Me.Button6.UseVisualStyleBackColor = True
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(46, 50)
+        Me.Button5.Location = New System.Drawing.Point(46, 58)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(36, 30)
+        Me.Button5.Size = New System.Drawing.Size(36, 34)
         Me.Button5.TabIndex = 4
         Me.Button5.Text = "5"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(6, 50)
+        Me.Button4.Location = New System.Drawing.Point(6, 58)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(36, 30)
+        Me.Button4.Size = New System.Drawing.Size(36, 34)
         Me.Button4.TabIndex = 3
         Me.Button4.Text = "4"
         Me.Button4.UseVisualStyleBackColor = True
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(86, 16)
+        Me.Button9.Location = New System.Drawing.Point(86, 18)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(36, 30)
+        Me.Button9.Size = New System.Drawing.Size(36, 34)
         Me.Button9.TabIndex = 2
         Me.Button9.Text = "9"
         Me.Button9.UseVisualStyleBackColor = True
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(46, 16)
+        Me.Button8.Location = New System.Drawing.Point(46, 18)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(36, 30)
+        Me.Button8.Size = New System.Drawing.Size(36, 34)
         Me.Button8.TabIndex = 1
         Me.Button8.Text = "8"
         Me.Button8.UseVisualStyleBackColor = True
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(6, 16)
+        Me.Button7.Location = New System.Drawing.Point(6, 18)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(36, 30)
+        Me.Button7.Size = New System.Drawing.Size(36, 34)
         Me.Button7.TabIndex = 0
         Me.Button7.Text = "7"
         Me.Button7.UseVisualStyleBackColor = True
@@ -855,43 +855,43 @@ Partial Class calculator
         Me.GroupBox2.Controls.Add(Me.Button15)
         Me.GroupBox2.Controls.Add(Me.Button14)
         Me.GroupBox2.Controls.Add(Me.Button13)
-        Me.GroupBox2.Location = New System.Drawing.Point(140, 126)
+        Me.GroupBox2.Location = New System.Drawing.Point(140, 128)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(124, 154)
+        Me.GroupBox2.Size = New System.Drawing.Size(124, 182)
         Me.GroupBox2.TabIndex = 2
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Operators"
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(6, 118)
+        Me.Button12.Location = New System.Drawing.Point(6, 138)
         Me.Button12.Name = "Button12"
-        Me.Button12.Size = New System.Drawing.Size(112, 30)
+        Me.Button12.Size = New System.Drawing.Size(112, 34)
         Me.Button12.TabIndex = 8
         Me.Button12.Text = "="
         Me.Button12.UseVisualStyleBackColor = True
         '
         'Button18
         '
-        Me.Button18.Location = New System.Drawing.Point(46, 84)
+        Me.Button18.Location = New System.Drawing.Point(46, 98)
         Me.Button18.Name = "Button18"
-        Me.Button18.Size = New System.Drawing.Size(36, 30)
+        Me.Button18.Size = New System.Drawing.Size(36, 34)
         Me.Button18.TabIndex = 7
         Me.Button18.Text = "CE"
         Me.Button18.UseVisualStyleBackColor = True
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(6, 84)
+        Me.Button17.Location = New System.Drawing.Point(6, 98)
         Me.Button17.Name = "Button17"
-        Me.Button17.Size = New System.Drawing.Size(36, 30)
+        Me.Button17.Size = New System.Drawing.Size(36, 34)
         Me.Button17.TabIndex = 6
         Me.Button17.Text = "C"
         Me.Button17.UseVisualStyleBackColor = True
         '
         'Button33
         '
-        Me.Button33.Location = New System.Drawing.Point(86, 62)
+        Me.Button33.Location = New System.Drawing.Point(86, 64)
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(32, 44)
         Me.Button33.TabIndex = 5
@@ -900,7 +900,7 @@ Partial Class calculator
         '
         'Button34
         '
-        Me.Button34.Location = New System.Drawing.Point(86, 16)
+        Me.Button34.Location = New System.Drawing.Point(86, 18)
         Me.Button34.Name = "Button34"
         Me.Button34.Size = New System.Drawing.Size(32, 44)
         Me.Button34.TabIndex = 4
@@ -909,36 +909,36 @@ Partial Class calculator
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(46, 50)
+        Me.Button16.Location = New System.Drawing.Point(46, 58)
         Me.Button16.Name = "Button16"
-        Me.Button16.Size = New System.Drawing.Size(36, 30)
+        Me.Button16.Size = New System.Drawing.Size(36, 34)
         Me.Button16.TabIndex = 3
         Me.Button16.Text = "/"
         Me.Button16.UseVisualStyleBackColor = True
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(6, 50)
+        Me.Button15.Location = New System.Drawing.Point(6, 58)
         Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(36, 30)
+        Me.Button15.Size = New System.Drawing.Size(36, 34)
         Me.Button15.TabIndex = 2
         Me.Button15.Text = "x"
         Me.Button15.UseVisualStyleBackColor = True
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(46, 16)
+        Me.Button14.Location = New System.Drawing.Point(46, 18)
         Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(36, 30)
+        Me.Button14.Size = New System.Drawing.Size(36, 34)
         Me.Button14.TabIndex = 1
         Me.Button14.Text = "-"
         Me.Button14.UseVisualStyleBackColor = True
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(6, 16)
+        Me.Button13.Location = New System.Drawing.Point(6, 18)
         Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(36, 30)
+        Me.Button13.Size = New System.Drawing.Size(36, 34)
         Me.Button13.TabIndex = 0
         Me.Button13.Text = "+"
         Me.Button13.UseVisualStyleBackColor = True
@@ -1036,27 +1036,27 @@ Partial Class calculator
         '
         Me.GroupBox4.Controls.Add(Me.Button32)
         Me.GroupBox4.Controls.Add(Me.Button31)
-        Me.GroupBox4.Location = New System.Drawing.Point(272, 126)
+        Me.GroupBox4.Location = New System.Drawing.Point(272, 128)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(140, 58)
+        Me.GroupBox4.Size = New System.Drawing.Size(140, 86)
         Me.GroupBox4.TabIndex = 4
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Functions"
         '
         'Button32
         '
-        Me.Button32.Location = New System.Drawing.Point(72, 18)
+        Me.Button32.Location = New System.Drawing.Point(72, 24)
         Me.Button32.Name = "Button32"
-        Me.Button32.Size = New System.Drawing.Size(62, 30)
+        Me.Button32.Size = New System.Drawing.Size(62, 44)
         Me.Button32.TabIndex = 1
         Me.Button32.Text = "root"
         Me.Button32.UseVisualStyleBackColor = True
         '
         'Button31
         '
-        Me.Button31.Location = New System.Drawing.Point(6, 18)
+        Me.Button31.Location = New System.Drawing.Point(6, 24)
         Me.Button31.Name = "Button31"
-        Me.Button31.Size = New System.Drawing.Size(62, 30)
+        Me.Button31.Size = New System.Drawing.Size(62, 44)
         Me.Button31.TabIndex = 0
         Me.Button31.Text = "x^y"
         Me.Button31.UseVisualStyleBackColor = True
@@ -1067,7 +1067,7 @@ Partial Class calculator
         Me.GroupBox7.Controls.Add(Me.Button20)
         Me.GroupBox7.Controls.Add(Me.Button19)
         Me.GroupBox7.Controls.Add(Me.TextBox5)
-        Me.GroupBox7.Location = New System.Drawing.Point(416, 126)
+        Me.GroupBox7.Location = New System.Drawing.Point(416, 128)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(152, 86)
         Me.GroupBox7.TabIndex = 5
@@ -1078,7 +1078,7 @@ Partial Class calculator
         '
         Me.Button21.Location = New System.Drawing.Point(102, 46)
         Me.Button21.Name = "Button21"
-        Me.Button21.Size = New System.Drawing.Size(44, 30)
+        Me.Button21.Size = New System.Drawing.Size(44, 34)
         Me.Button21.TabIndex = 3
         Me.Button21.Text = "MC"
         Me.Button21.UseVisualStyleBackColor = True
@@ -1087,7 +1087,7 @@ Partial Class calculator
         '
         Me.Button20.Location = New System.Drawing.Point(54, 46)
         Me.Button20.Name = "Button20"
-        Me.Button20.Size = New System.Drawing.Size(44, 30)
+        Me.Button20.Size = New System.Drawing.Size(44, 34)
         Me.Button20.TabIndex = 2
         Me.Button20.Text = "MR"
         Me.Button20.UseVisualStyleBackColor = True
@@ -1096,7 +1096,7 @@ Partial Class calculator
         '
         Me.Button19.Location = New System.Drawing.Point(6, 46)
         Me.Button19.Name = "Button19"
-        Me.Button19.Size = New System.Drawing.Size(44, 30)
+        Me.Button19.Size = New System.Drawing.Size(44, 34)
         Me.Button19.TabIndex = 1
         Me.Button19.Text = "MS"
         Me.Button19.UseVisualStyleBackColor = True
@@ -1113,18 +1113,18 @@ Partial Class calculator
         '
         'Button23
         '
-        Me.Button23.Location = New System.Drawing.Point(272, 254)
+        Me.Button23.Location = New System.Drawing.Point(272, 280)
         Me.Button23.Name = "Button23"
-        Me.Button23.Size = New System.Drawing.Size(145, 26)
+        Me.Button23.Size = New System.Drawing.Size(145, 30)
         Me.Button23.TabIndex = 6
         Me.Button23.Text = "vvv"
         Me.Button23.UseVisualStyleBackColor = True
         '
         'Button41
         '
-        Me.Button41.Location = New System.Drawing.Point(423, 254)
+        Me.Button41.Location = New System.Drawing.Point(423, 280)
         Me.Button41.Name = "Button41"
-        Me.Button41.Size = New System.Drawing.Size(145, 26)
+        Me.Button41.Size = New System.Drawing.Size(145, 30)
         Me.Button41.TabIndex = 7
         Me.Button41.Text = ">>>>>>>>>>>>"
         Me.Button41.UseVisualStyleBackColor = True
@@ -1171,14 +1171,14 @@ Partial Class calculator
         Me.GroupBox8.Controls.Add(Me.ListBox1)
         Me.GroupBox8.Location = New System.Drawing.Point(580, 28)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(273, 254)
+        Me.GroupBox8.Size = New System.Drawing.Size(273, 282)
         Me.GroupBox8.TabIndex = 9
         Me.GroupBox8.TabStop = False
         Me.GroupBox8.Text = "Variables"
         '
         'Button40
         '
-        Me.Button40.Location = New System.Drawing.Point(140, 220)
+        Me.Button40.Location = New System.Drawing.Point(140, 246)
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(127, 28)
         Me.Button40.TabIndex = 6
@@ -1187,7 +1187,7 @@ Partial Class calculator
         '
         'Button39
         '
-        Me.Button39.Location = New System.Drawing.Point(6, 220)
+        Me.Button39.Location = New System.Drawing.Point(6, 246)
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(127, 28)
         Me.Button39.TabIndex = 5
@@ -1196,7 +1196,7 @@ Partial Class calculator
         '
         'Button38
         '
-        Me.Button38.Location = New System.Drawing.Point(140, 188)
+        Me.Button38.Location = New System.Drawing.Point(140, 214)
         Me.Button38.Name = "Button38"
         Me.Button38.Size = New System.Drawing.Size(127, 28)
         Me.Button38.TabIndex = 4
@@ -1205,7 +1205,7 @@ Partial Class calculator
         '
         'Button37
         '
-        Me.Button37.Location = New System.Drawing.Point(6, 188)
+        Me.Button37.Location = New System.Drawing.Point(6, 214)
         Me.Button37.Name = "Button37"
         Me.Button37.Size = New System.Drawing.Size(127, 28)
         Me.Button37.TabIndex = 3
@@ -1214,7 +1214,7 @@ Partial Class calculator
         '
         'Button36
         '
-        Me.Button36.Location = New System.Drawing.Point(140, 156)
+        Me.Button36.Location = New System.Drawing.Point(140, 182)
         Me.Button36.Name = "Button36"
         Me.Button36.Size = New System.Drawing.Size(127, 28)
         Me.Button36.TabIndex = 2
@@ -1223,7 +1223,7 @@ Partial Class calculator
         '
         'Button35
         '
-        Me.Button35.Location = New System.Drawing.Point(6, 156)
+        Me.Button35.Location = New System.Drawing.Point(6, 182)
         Me.Button35.Name = "Button35"
         Me.Button35.Size = New System.Drawing.Size(127, 28)
         Me.Button35.TabIndex = 1
@@ -1235,7 +1235,7 @@ Partial Class calculator
         Me.ListBox1.FormattingEnabled = True
         Me.ListBox1.Location = New System.Drawing.Point(6, 16)
         Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(261, 134)
+        Me.ListBox1.Size = New System.Drawing.Size(261, 160)
         Me.ListBox1.TabIndex = 0
         '
         'ContextMenuStrip1
