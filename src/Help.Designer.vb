@@ -58,7 +58,7 @@ Partial Class Help
         Me.MinimizeBox = False
         Me.Name = "Help"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "ZalvaTix Help"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -116,7 +116,7 @@ Partial Class Options
         Me.MinimizeBox = False
         Me.Name = "Options"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "-Options-"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -193,7 +193,7 @@ Partial Class calculator
         Me.openmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.opentool, Me.recenttool})
         Me.openmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.openmenu.Name = "openmenu"
-        Me.openmenu.Size = New System.Drawing.Size(49, 22)
+        Me.openmenu.Size = New System.Drawing.Size(61, 22)
         Me.openmenu.Text = "Open"
         '
         'opentool
@@ -256,7 +256,7 @@ Partial Class calculator
         Me.savebutton.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripMenuItem, Me.SaveAsToolStripMenuItem})
         Me.savebutton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.savebutton.Name = "savebutton"
-        Me.savebutton.Size = New System.Drawing.Size(44, 22)
+        Me.savebutton.Size = New System.Drawing.Size(58, 22)
         Me.savebutton.Text = "Save"
         '
         'SaveToolStripMenuItem
@@ -282,7 +282,7 @@ Partial Class calculator
         Me.modemenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.scientific, Me.standard})
         Me.modemenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.modemenu.Name = "modemenu"
-        Me.modemenu.Size = New System.Drawing.Size(51, 22)
+        Me.modemenu.Size = New System.Drawing.Size(62, 22)
         Me.modemenu.Text = "Mode"
         '
         'scientific
@@ -309,7 +309,7 @@ Partial Class calculator
         Me.optionbut.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.optionbut.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.optionbut.Name = "optionbut"
-        Me.optionbut.Size = New System.Drawing.Size(53, 22)
+        Me.optionbut.Size = New System.Drawing.Size(70, 22)
         Me.optionbut.Text = "Options"
         '
         'ToolStripSeparator17
@@ -322,7 +322,7 @@ Partial Class calculator
         Me.uniconbutton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.uniconbutton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.uniconbutton.Name = "uniconbutton"
-        Me.uniconbutton.Size = New System.Drawing.Size(91, 22)
+        Me.uniconbutton.Size = New System.Drawing.Size(121, 22)
         Me.uniconbutton.Text = "Unit Converter"
         '
         'ToolStripSeparator5
@@ -336,7 +336,7 @@ Partial Class calculator
         Me.logmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.shlogtool, Me.clearlogtool, Me.ToolStripSeparator20, Me.copyalltool})
         Me.logmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.logmenu.Name = "logmenu"
-        Me.logmenu.Size = New System.Drawing.Size(40, 22)
+        Me.logmenu.Size = New System.Drawing.Size(48, 22)
         Me.logmenu.Text = "Log"
         '
         'shlogtool
@@ -368,7 +368,7 @@ Partial Class calculator
         Me.varmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.shvarmenu, Me.ToolStripSeparator22, Me.addtool, Me.addftool, Me.addstool, Me.addrtool, Me.ToolStripSeparator21, Me.vardel, Me.varclear})
         Me.varmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.varmenu.Name = "varmenu"
-        Me.varmenu.Size = New System.Drawing.Size(67, 22)
+        Me.varmenu.Size = New System.Drawing.Size(89, 22)
         Me.varmenu.Text = "Variables"
         '
         'shvarmenu
@@ -434,7 +434,7 @@ Partial Class calculator
         Me.functionsmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.FtyftToolStripMenuItem, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem6, Me.ToolStripMenuItem14, Me.ToolStripSeparator18, Me.ToolStripMenuItem15, Me.ToolStripSeparator26, Me.XToolStripMenuItem, Me.XToolStripMenuItem1})
         Me.functionsmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.functionsmenu.Name = "functionsmenu"
-        Me.functionsmenu.Size = New System.Drawing.Size(124, 22)
+        Me.functionsmenu.Size = New System.Drawing.Size(171, 22)
         Me.functionsmenu.Text = "Operators/Functions"
         '
         'ToolStripMenuItem10
@@ -506,7 +506,7 @@ Partial Class calculator
         Me.trigomenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.pitool, Me.pi2tool, Me.pi3tool, Me.pi4tool, Me.pi6tool, Me.ToolStripSeparator25, Me.sine, Me.cosine, Me.tangent})
         Me.trigomenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.trigomenu.Name = "trigomenu"
-        Me.trigomenu.Size = New System.Drawing.Size(87, 22)
+        Me.trigomenu.Size = New System.Drawing.Size(120, 22)
         Me.trigomenu.Text = "Trigonometry"
         '
         'pitool
@@ -568,7 +568,7 @@ Partial Class calculator
         Me.memmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.memsave, Me.memload, Me.memclear})
         Me.memmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.memmenu.Name = "memmenu"
-        Me.memmenu.Size = New System.Drawing.Size(61, 22)
+        Me.memmenu.Size = New System.Drawing.Size(82, 22)
         Me.memmenu.Text = "Memory"
         '
         'memsave
@@ -595,7 +595,7 @@ Partial Class calculator
         Me.miscmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.deletetool, Me.ToolStripSeparator27, Me.Ctool, Me.cetool})
         Me.miscmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.miscmenu.Name = "miscmenu"
-        Me.miscmenu.Size = New System.Drawing.Size(42, 22)
+        Me.miscmenu.Size = New System.Drawing.Size(55, 22)
         Me.miscmenu.Text = "Misc"
         '
         'deletetool
@@ -631,7 +631,7 @@ Partial Class calculator
         Me.helpbut.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.helpbut.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.helpbut.Name = "helpbut"
-        Me.helpbut.Size = New System.Drawing.Size(36, 22)
+        Me.helpbut.Size = New System.Drawing.Size(46, 22)
         Me.helpbut.Text = "Help"
         '
         'aboutbutton
@@ -639,7 +639,7 @@ Partial Class calculator
         Me.aboutbutton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.aboutbutton.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.aboutbutton.Name = "aboutbutton"
-        Me.aboutbutton.Size = New System.Drawing.Size(44, 22)
+        Me.aboutbutton.Size = New System.Drawing.Size(56, 22)
         Me.aboutbutton.Text = "About"
         '
         'ToolStripSeparator29
@@ -652,7 +652,7 @@ Partial Class calculator
         Me.ToolStripButton7.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripButton7.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Size = New System.Drawing.Size(55, 22)
+        Me.ToolStripButton7.Size = New System.Drawing.Size(72, 22)
         Me.ToolStripButton7.Text = "Channel"
         '
         'ToolStripSeparator3
@@ -665,7 +665,7 @@ Partial Class calculator
         Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Size = New System.Drawing.Size(49, 22)
+        Me.ToolStripButton1.Size = New System.Drawing.Size(66, 22)
         Me.ToolStripButton1.Text = "Update"
         '
         'GroupBox5

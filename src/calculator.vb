@@ -43,6 +43,15 @@ Partial Public Class calculator
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' Mono lays the tool strip out wrongly when the window is first shown: the items it takes back
+    ''' from the overflow keep their places in it and cover the first items. Laying it out again puts
+    ''' them in place.
+    ''' </summary>
+    Private Sub calculator_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ToolStrip1.PerformLayout()
+    End Sub
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

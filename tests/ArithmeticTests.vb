@@ -190,6 +190,9 @@ Public Class ArithmeticTests
         Assert.AreEqual("9", Calc().TextBox3.Text)
         Raise(Calc(), "OnKeyDown", New KeyEventArgs(Keys.L))
         Assert.AreEqual(640, Calc().Height)
+        OnDialog = Sub(f) f.Close()
+        Raise(Calc(), "OnKeyDown", New KeyEventArgs(Keys.F1))
+        Assert.IsNull(OnDialog)
     End Sub
 
     <Test>

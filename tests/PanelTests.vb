@@ -95,6 +95,7 @@ Public Class PanelTests
 
     <Test>
     Public Sub StandardAndScientificModes()
+        Assert.AreEqual(Calc().optionbut.Bounds.Right + 6, Calc().uniconbutton.Bounds.X)
         Calc().standard.PerformClick()
         Assert.AreEqual(280, Calc().Width)
         Assert.IsFalse(Calc().Button33.Visible)
