@@ -276,21 +276,21 @@ Partial Public Class calculator
     End Sub
     ''' <summary>
     ''' Decimal point entry. Unlike the digits, pressing it after "=" carries the last result into
-    ''' the first operand instead of clearing it, so the user can keep typing after the result.
+    ''' the first operand instead of clearing it, so the user can keep typing after the result. A
+    ''' result that is no number, such as "MATH ERROR", is carried as 0.
     ''' </summary>
     Private Sub docomma()
         If My.Settings.eq Then
             My.Settings.eq = False
-            My.Settings.val1 = TextBox3.Text
-            TextBox1.Text = TextBox3.Text
+            My.Settings.val1 = Val(TextBox3.Text)
+            TextBox1.Text = Val(TextBox3.Text)
             TextBox2.Text = ""
             TextBox3.Text = ""
             My.Settings.val2 = 0
             sym.Text = ""
         End If
         If My.Settings.lbl1 Then
-            ' Only one separator is allowed per operand. A "," also blocks a second one, because a
-            ' number turned into text by the current culture may already hold a comma. The
+            ' Only one separator is allowed per operand, and a "," blocks a second one too. The
             ' separator added is always ".", which is the only decimal point Val reads.
             If Not TextBox1.Text.Contains(",") And Not TextBox1.Text.Contains(".") Then
                 ' An empty operand becomes "0." rather than ".".
@@ -581,16 +581,16 @@ Partial Public Class calculator
             ' the value the operation started from.
             result = (My.Settings.val1)
             If sym.Text = "+" Then
-                ' The Double result is turned into text using the current culture when it is put
-                ' into the box.
+                ' The Double result is turned into text using the current culture, which
+                ' calculator_Load sets to the invariant one, when it is put into the box.
                 TextBox1.Text = Val(My.Settings.val1 + My.Settings.val2)
             ElseIf sym.Text = "-" Then
                 TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text <> "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
                 TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 ' Division by zero shows the message in the chosen language and leaves the
                 ' operands and symbol unchanged, so the user can fix the divisor. A language other
                 ' than the three listed exits without a message.

@@ -43,11 +43,10 @@ Partial Public Class calculator
                 TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text <> "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
                 TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
-                ' The zero check compares the text of TextBox2, so only an entry of exactly "0"
-                ' takes this branch.
+            ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
+                ' The zero check compares the value of TextBox2, so "0.0" takes this branch too.
                 If My.Settings.Language = "English" Then
                     MsgBox("Cannot divide by zero!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "French" Then
@@ -141,9 +140,9 @@ Partial Public Class calculator
                 TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text <> "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
                 TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 If My.Settings.Language = "English" Then
                     MsgBox("Cannot divide by zero!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "French" Then
@@ -232,9 +231,9 @@ Partial Public Class calculator
                 TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
             ElseIf sym.Text = "x" Then
                 TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text <> "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
                 TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
-            ElseIf sym.Text = "/" And TextBox2.Text = "0" Then
+            ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 If My.Settings.Language = "English" Then
                     MsgBox("Cannot divide by zero!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "French" Then

@@ -303,8 +303,10 @@ Partial Public Class calculator
                 ' log is set to the loaded text so that it matches TextBox4 before addentry is
                 ' called.
                 log = TextBox4.Text
-                ' The loaded text already exists on disk, so it counts as saved.
+                ' The loaded text already exists on disk, so it counts as saved, and a later save
+                ' writes back to this file.
                 saved = True
+                selpath = OpenFileDialog1.FileName
                 addentry()
             Else
                 MsgBox("Error." & vbNewLine & "ERROR CODE OPENxIE: INVALID EXTENTION", MsgBoxStyle.Critical)

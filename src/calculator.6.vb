@@ -294,7 +294,7 @@ Partial Public Class calculator
         addtool.Text = "Legg"
         addftool.Text = "Legg Første Verdi"
         addstool.Text = "Legg Anddre Verdi"
-        addrtool.Text = "Fjern Logg"
+        addrtool.Text = "Legg Resultat"
         vardel.Text = "Slett Valgt"
         varclear.Text = "Fjern"
         functionsmenu.Text = "Operatører/Funksjoner"
@@ -344,6 +344,9 @@ Partial Public Class calculator
     ''' recent-file names, and settings are saved last.
     ''' </summary>
     Private Sub calculator_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Numbers are turned into text with the invariant culture, so the decimal mark on screen and
+        ' in the log is the "." that Val reads back, whatever the system's culture.
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
         ' The wizard is shown modally before any language is applied to this form. Frst is set
         ' once the dialog returns, however it was closed, so closing it early still counts as the
         ' first run being done.
@@ -389,14 +392,14 @@ Partial Public Class calculator
         My.Settings.eq = False
         ' Registration runs on every start while Shell is on. An empty value name sets a key's
         ' default value. Here .vbtlog points to the vbtlogfile class, whose open command passes
-        ' the chosen file to this executable.
+        ' the chosen file to this executable, both in quotes so that spaces in them are kept.
         If My.Settings.Shell = True Then
             ' Writing under ClassesRoot can fail without administrator rights. The empty Catch
             ' lets start-up continue with the association unchanged.
             Try
                 My.Computer.Registry.ClassesRoot.CreateSubKey(".vbtlog").SetValue("", "vbtlogfile")
                 My.Computer.Registry.ClassesRoot.CreateSubKey("vbtlogfile").SetValue("", "ZalvaTix log file")
-                My.Computer.Registry.ClassesRoot.CreateSubKey("vbtlogfile\Shell\Open\command").SetValue("", Application.ExecutablePath & " %1")
+                My.Computer.Registry.ClassesRoot.CreateSubKey("vbtlogfile\Shell\Open\command").SetValue("", """" & Application.ExecutablePath & """ ""%1""")
                 ' This icon path is the file that the block near the end of this method writes
                 ' under C:\Calculator.
                 My.Computer.Registry.ClassesRoot.CreateSubKey("vbtlogfile\DefaultIcon").SetValue("", "C:\Calculator\Shell.ico")
@@ -409,8 +412,8 @@ Partial Public Class calculator
         Dim cmdLine As String = Command()
         If cmdLine <> String.Empty Then
             Dim filepath As String = cmdLine.Replace("""", "")
-            Dim reader As New StreamReader(filepath)
             Try
+                Dim reader As New StreamReader(filepath)
                 ' The whole file becomes the log text. log is assigned from TextBox4 only after
                 ' the box holds the file contents.
                 TextBox4.Text = reader.ReadToEnd

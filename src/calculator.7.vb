@@ -158,7 +158,7 @@ Partial Public Class calculator
 
     Private Sub CopyAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyAllToolStripMenuItem.Click
         Clipboard.Clear()
-        Clipboard.SetText(TextBox4.Text)
+        If TextBox4.Text <> "" Then Clipboard.SetText(TextBox4.Text)
     End Sub
     ''' <summary>
     ''' The window changes size in 5 px steps, and each loop stops only at exact equality. The
@@ -192,7 +192,7 @@ Partial Public Class calculator
     ''' Deletes the selected saved value, or shows a message when nothing is selected.
     ''' </summary>
     Private Sub Button36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
-        If ListBox1.SelectedItem = VariantType.Empty Then
+        If ListBox1.SelectedItem Is Nothing Then
             If My.Settings.Language = "English" Then
                 MsgBox("No value found", 0, )
             ElseIf My.Settings.Language = "French" Then
@@ -560,9 +560,10 @@ Partial Public Class calculator
     End Sub
 
     Private Sub CopyAllToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyalltool.Click
-        ' The clipboard is emptied first, so it holds only the log text afterwards.
+        ' The clipboard is emptied first, so it holds only the log text afterwards. SetText refuses
+        ' an empty text, so an empty log leaves the clipboard empty.
         Clipboard.Clear()
-        Clipboard.SetText(TextBox4.Text)
+        If TextBox4.Text <> "" Then Clipboard.SetText(TextBox4.Text)
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uniconbutton.Click

@@ -18,7 +18,6 @@ Partial Public Class calculator
                     Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                         Case MsgBoxResult.No
                             'do nothing
                     End Select
@@ -26,7 +25,6 @@ Partial Public Class calculator
                     Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                         Case MsgBoxResult.No
                             'do nothing
                     End Select
@@ -34,7 +32,6 @@ Partial Public Class calculator
                     Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                         Case MsgBoxResult.No
                             'do nothing
                     End Select
@@ -181,14 +178,14 @@ Partial Public Class calculator
     End Sub
 
     Private Sub OpenNewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles opentool.Click
-        ' If SaveLog is on, the log is unsaved and the answer is No, no open dialog is shown.
+        ' If SaveLog is on and the log is unsaved, the user is asked to save it before the open dialog
+        ' is shown, whatever the answer.
         If My.Settings.SaveLog = True Then
             If saved = False Then
                 If My.Settings.Language = "English" Then
                     Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                         Case MsgBoxResult.No
                             'do nothing
                     End Select
@@ -196,7 +193,6 @@ Partial Public Class calculator
                     Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                         Case MsgBoxResult.No
                             'do nothing
                     End Select
@@ -204,19 +200,15 @@ Partial Public Class calculator
                     Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                         Case MsgBoxResult.Yes
                             save()
-                            End
                         Case MsgBoxResult.No
                             'do nothing
                     End Select
                 End If
-            ElseIf saved = True Then
-                OpenFileDialog1.ShowDialog()
             End If
+            OpenFileDialog1.ShowDialog()
         Else
             OpenFileDialog1.ShowDialog()
         End If
-        ' selpath takes whatever FileName holds, whether or not a dialog was shown this time.
-        selpath = OpenFileDialog1.FileName
     End Sub
 
     Private Sub EmptyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmptyToolStripMenuItem.Click
@@ -227,7 +219,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -235,7 +226,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -243,7 +233,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -281,7 +270,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -289,7 +277,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -297,7 +284,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -337,7 +323,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -345,7 +330,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select
@@ -353,7 +337,6 @@ Partial Public Class calculator
                         Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                             Case MsgBoxResult.No
                                 'do nothing
                         End Select

@@ -16,21 +16,18 @@ Partial Public Class calculator
                         Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                         End Select
                     End If
                     If My.Settings.Language = "French" Then
                         Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                         End Select
                     End If
                     If My.Settings.Language = "Norsk" Then
                         Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                         End Select
                     End If
                 End If
@@ -66,21 +63,18 @@ Partial Public Class calculator
                         Select Case MsgBox("Would you like to save your log?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                         End Select
                     End If
                     If My.Settings.Language = "French" Then
                         Select Case MsgBox("Voulez-vous enregistrer votre historique?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                         End Select
                     End If
                     If My.Settings.Language = "Norsk" Then
                         Select Case MsgBox("Vil du lagre din logg?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Confirmation")
                             Case MsgBoxResult.Yes
                                 save()
-                                End
                         End Select
                     End If
                 End If
@@ -192,7 +186,7 @@ Partial Public Class calculator
     Private Sub tmrRECENT_Tick(sender As Object, e As EventArgs) Handles tmrRECENT.Tick
         ' Any of the three language placeholders counts as empty, so placeholders left over from a
         ' change of language are never treated as file paths.
-        If Not EmptyToolStripMenuItem.Text = "(Empty)" And Not EmptyToolStripMenuItem.Text = "(Vide)" And Not EmptyToolStripMenuItem.Text = "(Tom" Then
+        If Not EmptyToolStripMenuItem.Text = "(Empty)" And Not EmptyToolStripMenuItem.Text = "(Vide)" And Not EmptyToolStripMenuItem.Text = "(Tom)" Then
             If Not My.Computer.FileSystem.FileExists(EmptyToolStripMenuItem.Text) Then
                 EmptyToolStripMenuItem.Text = EmptyToolStripMenuItem1.Text
                 EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem2.Text
@@ -207,7 +201,7 @@ Partial Public Class calculator
                 End If
             End If
         End If
-        If Not EmptyToolStripMenuItem1.Text = "(Empty)" And Not EmptyToolStripMenuItem1.Text = "(Vide)" And Not EmptyToolStripMenuItem1.Text = "(Tom" Then
+        If Not EmptyToolStripMenuItem1.Text = "(Empty)" And Not EmptyToolStripMenuItem1.Text = "(Vide)" And Not EmptyToolStripMenuItem1.Text = "(Tom)" Then
             If Not My.Computer.FileSystem.FileExists(EmptyToolStripMenuItem1.Text) Then
                 EmptyToolStripMenuItem1.Text = EmptyToolStripMenuItem2.Text
                 EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem3.Text
@@ -221,7 +215,7 @@ Partial Public Class calculator
                 End If
             End If
         End If
-        If Not EmptyToolStripMenuItem2.Text = "(Empty)" And Not EmptyToolStripMenuItem2.Text = "(Vide)" And Not EmptyToolStripMenuItem2.Text = "(Tom" Then
+        If Not EmptyToolStripMenuItem2.Text = "(Empty)" And Not EmptyToolStripMenuItem2.Text = "(Vide)" And Not EmptyToolStripMenuItem2.Text = "(Tom)" Then
             If Not My.Computer.FileSystem.FileExists(EmptyToolStripMenuItem2.Text) Then
                 EmptyToolStripMenuItem2.Text = EmptyToolStripMenuItem3.Text
                 EmptyToolStripMenuItem3.Text = EmptyToolStripMenuItem4.Text
@@ -234,7 +228,7 @@ Partial Public Class calculator
                 End If
             End If
         End If
-        If Not EmptyToolStripMenuItem3.Text = "(Empty)" And Not EmptyToolStripMenuItem3.Text = "(Vide)" And Not EmptyToolStripMenuItem3.Text = "(Tom" Then
+        If Not EmptyToolStripMenuItem3.Text = "(Empty)" And Not EmptyToolStripMenuItem3.Text = "(Vide)" And Not EmptyToolStripMenuItem3.Text = "(Tom)" Then
             If Not My.Computer.FileSystem.FileExists(EmptyToolStripMenuItem3.Text) Then
                 EmptyToolStripMenuItem3.Text = EmptyToolStripMenuItem4.Text
                 If My.Settings.Language = "English" Then
@@ -246,7 +240,7 @@ Partial Public Class calculator
                 End If
             End If
         End If
-        If Not EmptyToolStripMenuItem4.Text = "(Empty)" And Not EmptyToolStripMenuItem4.Text = "(Vide)" And Not EmptyToolStripMenuItem4.Text = "(Tom" Then
+        If Not EmptyToolStripMenuItem4.Text = "(Empty)" And Not EmptyToolStripMenuItem4.Text = "(Vide)" And Not EmptyToolStripMenuItem4.Text = "(Tom)" Then
             If Not My.Computer.FileSystem.FileExists(EmptyToolStripMenuItem4.Text) Then
                 If My.Settings.Language = "English" Then
                     EmptyToolStripMenuItem4.Text = "(Empty)"

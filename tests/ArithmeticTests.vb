@@ -50,6 +50,8 @@ Public Class ArithmeticTests
         CollectionAssert.AreEqual({"Cannot divide by zero!"}, Messages)
         Press("+")
         Assert.AreEqual("0", Calc().TextBox1.Text)
+        Press("8/0=", ".")
+        Assert.AreEqual("0.", Calc().TextBox1.Text)
     End Sub
 
     <Test>
@@ -60,6 +62,21 @@ Public Class ArithmeticTests
         Assert.AreEqual("0", Calc().TextBox2.Text)
         Assert.AreEqual("/", Calc().sym.Text)
         Assert.AreEqual("", Calc().TextBox4.Text)
+    End Sub
+
+    <Test>
+    Public Sub ResultsKeepTheirFractionInACommaCulture()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Try
+            Press("7/2+1=")
+            Assert.AreEqual("4.5", Calc().TextBox3.Text)
+            Press("1/2=")
+            Calc().Button22.PerformClick()
+            Assert.AreEqual(Math.Tan(0.5), Val(Calc().TextBox1.Text), 0.000000001)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Test>

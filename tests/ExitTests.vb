@@ -41,6 +41,7 @@ Public Class ExitTests
     Public Sub CloseSavesTheLogWhenTheUserSaysYes()
         Dim r = Run("close", "Yes")
         Assert.AreEqual("2 x 2 = 4" & vbCrLf & "1 + 1 = 2" & vbCrLf, r(0))
+        StringAssert.Contains("<value>" & r(2) & "</value>", r(1))
     End Sub
 
     <Test>

@@ -105,6 +105,43 @@ Public Class LogFileTests
     End Sub
 
     <Test>
+    Public Sub AnsweringYesSavesThenOpensEveryRecentSlot()
+        Dim files = (From n In {"1", "2", "3", "4", "5"} Select LogFile(n & ".vbtlog")).ToArray()
+        For Each f In files
+            Open(f)
+        Next
+        Dim items = {Calc().EmptyToolStripMenuItem, Calc().EmptyToolStripMenuItem1, Calc().EmptyToolStripMenuItem2, Calc().EmptyToolStripMenuItem3, Calc().EmptyToolStripMenuItem4}
+        Dim current = files(4)
+        For i = 0 To 4
+            Dim opened = Slots()(i)
+            Press("1+" & i & "=")
+            items(i).PerformClick()
+            StringAssert.EndsWith("1 + " & i & " = " & (i + 1) & vbCrLf, File.ReadAllText(current))
+            StringAssert.StartsWith(Path.GetFileName(opened), Calc().TextBox4.Text)
+            current = opened
+        Next
+    End Sub
+
+    <Test>
+    Public Sub OpenAsksToSaveThenShowsTheDialogAndACancelKeepsTheLogsFile()
+        Dim a = LogFile("a.vbtlog"), b = LogFile("b.vbtlog")
+        Open(a)
+        Open(b)
+        Calc().EmptyToolStripMenuItem1.PerformClick()
+        For Each answer In {DialogResult.Yes, DialogResult.No}
+            Press("1+1=")
+            Me.Answer = answer
+            OnDialog = Sub(f) f.Close()
+            Calc().opentool.PerformClick()
+            Assert.IsNull(OnDialog)
+        Next
+        Assert.AreEqual("a.vbtlog" & "1 + 1 = 2" & vbCrLf, File.ReadAllText(a))
+        Calc().SaveToolStripMenuItem.PerformClick()
+        Assert.AreEqual("a.vbtlog" & "1 + 1 = 2" & vbCrLf & "1 + 1 = 2" & vbCrLf, File.ReadAllText(a))
+        Assert.AreEqual("b.vbtlog", File.ReadAllText(b))
+    End Sub
+
+    <Test>
     Public Sub MissingRecentFilesAreDroppedAndClearEmptiesTheList()
         Dim a = LogFile("a.vbtlog"), b = LogFile("b.vbtlog")
         Open(a)

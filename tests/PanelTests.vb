@@ -29,6 +29,9 @@ Public Class PanelTests
 
     <Test>
     Public Sub CopyAllPutsTheLogOnTheClipboard()
+        Calc().copyalltool.PerformClick()
+        Calc().CopyAllToolStripMenuItem.PerformClick()
+        Assert.AreEqual("", Clipboard.GetText())
         Press("2x3=")
         Calc().copyalltool.PerformClick()
         Assert.AreEqual("2 x 3 = 6" & vbCrLf, Clipboard.GetText())

@@ -32,6 +32,10 @@ Public Class StartTests
         Assert.AreEqual("6 / 3 = 2" & vbCrLf, Calc().TextBox4.Text)
         Assert.AreEqual(640, Calc().Height)
         IO.File.Delete(file)
+        My.MyProject.Forms.calculator = Nothing
+        SetCommandLine(file)
+        Assert.IsTrue(Calc().Visible)
+        StringAssert.StartsWith("Invalid log file", Messages.Single())
     End Sub
 
     <Test>
@@ -39,7 +43,7 @@ Public Class StartTests
         My.Settings.Shell = True
         Calc()
         Assert.AreEqual("vbtlogfile", Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(".vbtlog").GetValue(""))
-        StringAssert.EndsWith(" %1", Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("vbtlogfile\Shell\Open\command").GetValue(""))
+        StringAssert.EndsWith("App.exe"" ""%1""", Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("vbtlogfile\Shell\Open\command").GetValue(""))
     End Sub
 
     ''' <summary>Serves the given version number on this machine and points UpdateUrl at it.</summary>
