@@ -56,7 +56,7 @@ Public Class Wizard
       PictureBox3.Image = My.Resources.Tumblr_c
    End Sub
 
-   Private Sub PictureBox3_MouseClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseClick
+   Private Sub PictureBox3_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseClick
       ' Process.Start hands the address to the shell, which opens it in the default browser.
       ' MouseClick comes after MouseUp, so the normal image is already back.
       Process.Start("http://tumblr.calcapp.example")

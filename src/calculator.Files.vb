@@ -80,7 +80,7 @@ Partial Public Class calculator
         End
     End Sub
 
-    Private Sub ScientificToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles standard.Click
+    Private Sub standard_Click(sender As Object, e As EventArgs) Handles standard.Click
         ' Repeat clicks on standard do nothing while the form is already in standard mode.
         If sta = False Then
             sta = True
@@ -126,7 +126,7 @@ Partial Public Class calculator
         End If
     End Sub
 
-    Private Sub StandartToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles scientific.Click
+    Private Sub scientific_Click(sender As Object, e As EventArgs) Handles scientific.Click
         ' At width 865, with the variables panel open, the switch is skipped and sta keeps its value.
         If Me.Width <> 865 Then
             sta = False
@@ -177,7 +177,7 @@ Partial Public Class calculator
         End If
     End Sub
 
-    Private Sub OpenNewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles opentool.Click
+    Private Sub opentool_Click(sender As Object, e As EventArgs) Handles opentool.Click
         ' If SaveLog is on and the log is unsaved, the user is asked to save it before the open dialog
         ' is shown, whatever the answer.
         If My.Settings.SaveLog = True Then

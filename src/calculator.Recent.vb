@@ -104,7 +104,7 @@ Partial Public Class calculator
     ''' Resets all five recent slots to the placeholder text of the current language. If the
     ''' language is none of the three, the slots keep their paths.
     ''' </summary>
-    Private Sub ClearToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles clearrecent.Click
+    Private Sub clearrecent_Click(sender As Object, e As EventArgs) Handles clearrecent.Click
         If My.Settings.Language = "English" Then
             EmptyToolStripMenuItem.Text = "(Empty)"
             EmptyToolStripMenuItem1.Text = "(Empty)"
@@ -144,7 +144,7 @@ Partial Public Class calculator
     ''' <summary>
     ''' Wired to the form and every control for the same reason as the KeyPress handler below.
     ''' </summary>
-    Private Sub Button25_KeyUp(sender As Object, e As KeyEventArgs) Handles _
+    Private Sub calculator_KeyUp(sender As Object, e As KeyEventArgs) Handles _
         Me.KeyUp, TextBox1.KeyUp, TextBox2.KeyUp, _
         Button1.KeyUp, Button2.KeyUp, Button3.KeyUp, _
         Button4.KeyUp, Button5.KeyUp, Button6.KeyUp, _
@@ -291,7 +291,7 @@ Partial Public Class calculator
         End If
     End Sub
 
-    Private Sub SaveToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
+    Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
         save()
     End Sub
     Private Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
@@ -301,7 +301,7 @@ Partial Public Class calculator
     ''' The same handler is wired to the form and to every control, so typed keys are handled
     ''' wherever the focus is.
     ''' </summary>
-    Private Sub TextBox5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles _
+    Private Sub calculator_KeyPress(sender As Object, e As KeyPressEventArgs) Handles _
         Me.KeyPress, TextBox1.KeyPress, TextBox2.KeyPress, _
         Button1.KeyPress, Button2.KeyPress, Button3.KeyPress, _
         Button4.KeyPress, Button5.KeyPress, Button6.KeyPress, _

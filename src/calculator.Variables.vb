@@ -425,67 +425,67 @@ Partial Public Class calculator
         System.Diagnostics.Process.Start("http://www.youtube.com/examplechannel")
     End Sub
 
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aboutbutton.Click
+    Private Sub aboutbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aboutbutton.Click
         About.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpbut.Click
+    Private Sub helpbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpbut.Click
         Help.ShowDialog()
     End Sub
 
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memsave.Click
+    Private Sub memsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memsave.Click
         mems()
     End Sub
 
-    Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memload.Click
+    Private Sub memload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memload.Click
         meml()
     End Sub
 
-    Private Sub ClearToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memclear.Click
+    Private Sub memclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memclear.Click
         memc()
     End Sub
 
-    Private Sub DeleteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deletetool.Click
+    Private Sub deletetool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deletetool.Click
         del()
     End Sub
 
-    Private Sub ClearToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ctool.Click
+    Private Sub Ctool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ctool.Click
         c()
     End Sub
 
-    Private Sub ClearAllToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cetool.Click
+    Private Sub cetool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cetool.Click
         ce()
     End Sub
 
-    Private Sub InsertΠToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pitool.Click
+    Private Sub pitool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pitool.Click
         pi1()
     End Sub
 
-    Private Sub InsertΠ2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi2tool.Click
+    Private Sub pi2tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi2tool.Click
         pi2()
     End Sub
 
-    Private Sub InsertΠ3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi3tool.Click
+    Private Sub pi3tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi3tool.Click
         pi3()
     End Sub
 
-    Private Sub InsertΠ4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi4tool.Click
+    Private Sub pi4tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi4tool.Click
         pi4()
     End Sub
 
-    Private Sub InsertΠ6ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi6tool.Click
+    Private Sub pi6tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pi6tool.Click
         pi6()
     End Sub
 
-    Private Sub SinusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sine.Click
+    Private Sub sine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sine.Click
         dosin()
     End Sub
 
-    Private Sub CosinesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cosine.Click
+    Private Sub cosine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cosine.Click
         docos()
     End Sub
 
-    Private Sub TangentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tangent.Click
+    Private Sub tangent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tangent.Click
         dotan()
     End Sub
 
@@ -520,57 +520,57 @@ Partial Public Class calculator
     Private Sub XToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XToolStripMenuItem1.Click
         dosrt()
     End Sub
-    Private Sub ShowHideVariablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shvarmenu.Click
+    Private Sub shvarmenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shvarmenu.Click
         shvar()
     End Sub
 
-    Private Sub AddToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addtool.Click
+    Private Sub addtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addtool.Click
         Var.ShowDialog()
     End Sub
 
-    Private Sub AddFirstValueToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addftool.Click
+    Private Sub addftool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addftool.Click
         addfrst()
     End Sub
 
-    Private Sub AddSecondValueToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addstool.Click
+    Private Sub addstool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addstool.Click
         addsec()
     End Sub
 
-    Private Sub AddResultToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addrtool.Click
+    Private Sub addrtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addrtool.Click
         addres()
     End Sub
 
-    Private Sub DeleteSelectedToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vardel.Click
+    Private Sub vardel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles vardel.Click
         ListBox1.Items.Remove(ListBox1.SelectedItem)
     End Sub
 
-    Private Sub ClearToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles varclear.Click
+    Private Sub varclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles varclear.Click
         ListBox1.Items.Clear()
     End Sub
 
-    Private Sub ShowHideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shlogtool.Click
+    Private Sub shlogtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shlogtool.Click
         shlog()
     End Sub
 
-    Private Sub ClearToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearlogtool.Click
+    Private Sub clearlogtool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearlogtool.Click
         ' The log is cleared directly, not through clr(), which empties the saved-values list
         ' instead.
         TextBox4.Text = ""
         saved = True
     End Sub
 
-    Private Sub CopyAllToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyalltool.Click
+    Private Sub copyalltool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyalltool.Click
         ' The clipboard is emptied first, so it holds only the log text afterwards. SetText refuses
         ' an empty text, so an empty log leaves the clipboard empty.
         Clipboard.Clear()
         If TextBox4.Text <> "" Then Clipboard.SetText(TextBox4.Text)
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uniconbutton.Click
+    Private Sub uniconbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uniconbutton.Click
         Unicon.Show()
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optionbut.Click
+    Private Sub optionbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optionbut.Click
         Options.ShowDialog()
     End Sub
 
