@@ -136,7 +136,7 @@ Partial Class calculator
         Me.ToolStripSeparator22 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripSeparator21 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FtyftToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MinusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
@@ -431,7 +431,7 @@ Partial Class calculator
         'functionsmenu
         '
         Me.functionsmenu.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.functionsmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.FtyftToolStripMenuItem, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem6, Me.ToolStripMenuItem14, Me.ToolStripSeparator18, Me.ToolStripMenuItem15, Me.ToolStripSeparator26, Me.XToolStripMenuItem, Me.XToolStripMenuItem1})
+        Me.functionsmenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.MinusToolStripMenuItem, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem6, Me.ToolStripMenuItem14, Me.ToolStripSeparator18, Me.ToolStripMenuItem15, Me.ToolStripSeparator26, Me.XToolStripMenuItem, Me.XToolStripMenuItem1})
         Me.functionsmenu.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.functionsmenu.Name = "functionsmenu"
         Me.functionsmenu.Size = New System.Drawing.Size(171, 22)
@@ -443,11 +443,11 @@ Partial Class calculator
         Me.ToolStripMenuItem10.Size = New System.Drawing.Size(152, 22)
         Me.ToolStripMenuItem10.Text = "+"
         '
-        'FtyftToolStripMenuItem
+        'MinusToolStripMenuItem
         '
-        Me.FtyftToolStripMenuItem.Name = "FtyftToolStripMenuItem"
-        Me.FtyftToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.FtyftToolStripMenuItem.Text = "-"
+        Me.MinusToolStripMenuItem.Name = "MinusToolStripMenuItem"
+        Me.MinusToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.MinusToolStripMenuItem.Text = "-"
         '
         'ToolStripMenuItem11
         '

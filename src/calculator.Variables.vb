@@ -493,7 +493,7 @@ Partial Public Class calculator
         doplus()
     End Sub
 
-    Private Sub FtyftToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FtyftToolStripMenuItem.Click
+    Private Sub MinusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinusToolStripMenuItem.Click
         dominus()
     End Sub
 
