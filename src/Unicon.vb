@@ -144,11 +144,11 @@ Public Class Unicon
    Private Function hasvalue() As Boolean
       If TextBox2.Text = "" Then
          If My.Settings.Language = "English" Then
-            MsgBox("No value found", 0, )
+            MsgBox("No value found")
          ElseIf My.Settings.Language = "French" Then
-            MsgBox("Valeur non trouvée", 0, )
+            MsgBox("Valeur non trouvée")
          ElseIf My.Settings.Language = "Norsk" Then
-            MsgBox("Ingen verdi funnet", 0, )
+            MsgBox("Ingen verdi funnet")
          End If
          Return False
       End If

@@ -87,7 +87,7 @@ Partial Public Class calculator
                 ' A zero divisor is caught here instead of dividing. The result box shows MATH
                 ' ERROR, and the jump to Final still logs the attempt and resets the state like a
                 ' normal result.
-                If sym.Text = "/" And My.Settings.val2 = "0" Then
+                If sym.Text = "/" And My.Settings.val2 = 0 Then
                     If My.Settings.Language = "English" Then
                         MsgBox("Cannot divide by zero!", MsgBoxStyle.Critical)
                     ElseIf My.Settings.Language = "French" Then
@@ -98,7 +98,7 @@ Partial Public Class calculator
                     TextBox3.Text = "MATH ERROR"
                     GoTo Final
                 End If
-                If sym.Text = "/" And My.Settings.val2 <> "0" Then
+                If sym.Text = "/" And My.Settings.val2 <> 0 Then
                     TextBox3.Text = Val(My.Settings.val1 / My.Settings.val2)
                 End If
             Catch ex As Exception

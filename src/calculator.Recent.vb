@@ -164,9 +164,9 @@ Partial Public Class calculator
         Button41.KeyUp, ToolStrip1.KeyUp
 
 
-        ' &H48 is the key code for H. On H the trig buttons show full names. "Tangent" is set for
-        ' every language, and the other two labels follow the language.
-        If e.KeyValue = &H48 Then
+        ' On H the trig buttons show full names. "Tangent" is set for every language, and the
+        ' other two labels follow the language.
+        If e.KeyValue = Keys.H Then
             Button22.Text = "Tangent"
             If My.Settings.Language = "English" Then
                 Button25.Text = "Cosine"

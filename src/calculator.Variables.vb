@@ -11,17 +11,16 @@ Partial Public Class calculator
         ' In the typing states, the active operand never ends up empty: deleting its last digit
         ' leaves "0" and resets its stored value.
         If My.Settings.eq = False Then
-            ' If the first operand is empty, there is nothing to delete, so an error box is shown
-            ' (0 + 16 is OK with the critical icon).
+            ' If the first operand is empty, there is nothing to delete, so an error box is shown.
             If My.Settings.lbl1 = True And TextBox1.Text = "" Then
 
                 ' If Language is none of the three names, no message appears at all.
                 If My.Settings.Language = "English" Then
-                    MsgBox("No characters to delete!", 0 + 16)
+                    MsgBox("No characters to delete!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "French" Then
-                    MsgBox("Plus de caractère à supprimer!", 0 + 16)
+                    MsgBox("Plus de caractère à supprimer!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "Norsk" Then
-                    MsgBox("Ingen tall å slette!", 0 + 16)
+                    MsgBox("Ingen tall å slette!", MsgBoxStyle.Critical)
                 End If
             Else
                 ' Deleting while the second operand is "0" cancels the operator and returns to the
@@ -35,11 +34,11 @@ Partial Public Class calculator
                 Else
                     If My.Settings.lbl1 = True And TextBox1.Text = "0" Then
                         If My.Settings.Language = "English" Then
-                            MsgBox("No characters to delete!", 0 + 16)
+                            MsgBox("No characters to delete!", MsgBoxStyle.Critical)
                         ElseIf My.Settings.Language = "French" Then
-                            MsgBox("Plus de caractère à supprimer!", 0 + 16)
+                            MsgBox("Plus de caractère à supprimer!", MsgBoxStyle.Critical)
                         ElseIf My.Settings.Language = "Norsk" Then
-                            MsgBox("Ingen tall å slette!", 0 + 16)
+                            MsgBox("Ingen tall å slette!", MsgBoxStyle.Critical)
                         End If
                     Else
                         If My.Settings.lbl1 = True And Len(TextBox1.Text) >= 1 Then
@@ -75,20 +74,20 @@ Partial Public Class calculator
             My.Settings.eq = False
             If TextBox1.Text = "" Then
                 If My.Settings.Language = "English" Then
-                    MsgBox("No characters to delete!", 0 + 16)
+                    MsgBox("No characters to delete!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "French" Then
-                    MsgBox("Plus de caractère à supprimer!", 0 + 16)
+                    MsgBox("Plus de caractère à supprimer!", MsgBoxStyle.Critical)
                 ElseIf My.Settings.Language = "Norsk" Then
-                    MsgBox("Ingen tall å slette!", 0 + 16)
+                    MsgBox("Ingen tall å slette!", MsgBoxStyle.Critical)
                 End If
             Else
                 If TextBox1.Text = "0" Then
                     If My.Settings.Language = "English" Then
-                        MsgBox("No characters to delete!", 0 + 16)
+                        MsgBox("No characters to delete!", MsgBoxStyle.Critical)
                     ElseIf My.Settings.Language = "French" Then
-                        MsgBox("Plus de caractère à supprimer!", 0 + 16)
+                        MsgBox("Plus de caractère à supprimer!", MsgBoxStyle.Critical)
                     ElseIf My.Settings.Language = "Norsk" Then
-                        MsgBox("Ingen tall å slette!", 0 + 16)
+                        MsgBox("Ingen tall å slette!", MsgBoxStyle.Critical)
                     End If
                 Else
                     If Len(TextBox1.Text) >= 1 Then
@@ -124,26 +123,26 @@ Partial Public Class calculator
             ElseIf e.KeyValue = Keys.V And Me.Width = 580 Or e.KeyCode = Keys.V And Me.Width = 865 Then
                 shvar()
 
-            ElseIf e.KeyValue = 111 Then
+            ElseIf e.KeyValue = Keys.Divide Then
                 dodiv()
 
-            ElseIf e.KeyValue = 109 Then
+            ElseIf e.KeyValue = Keys.Subtract Then
                 dominus()
-            ElseIf e.KeyValue = 107 Then
+            ElseIf e.KeyValue = Keys.Add Then
                 doplus()
-            ElseIf e.KeyValue = 106 Then
+            ElseIf e.KeyValue = Keys.Multiply Then
                 doby()
-            ElseIf e.KeyValue = 67 And Me.Width = 580 Or e.KeyCode = Keys.C And Me.Width = 865 Then
+            ElseIf e.KeyValue = Keys.C And Me.Width = 580 Or e.KeyCode = Keys.C And Me.Width = 865 Then
                 docos()
-            ElseIf e.KeyValue = 83 And Me.Width = 580 Or e.KeyCode = Keys.S And Me.Width = 865 Then
+            ElseIf e.KeyValue = Keys.S And Me.Width = 580 Or e.KeyCode = Keys.S And Me.Width = 865 Then
                 dosin()
-            ElseIf e.KeyValue = 84 And Me.Width = 580 Or e.KeyCode = Keys.T And Me.Width = 865 Then
+            ElseIf e.KeyValue = Keys.T And Me.Width = 580 Or e.KeyCode = Keys.T And Me.Width = 865 Then
                 dotan()
-            ElseIf e.KeyValue = 35 Then
+            ElseIf e.KeyValue = Keys.End Then
                 doeq()
-            ElseIf e.KeyValue = 45 Then
+            ElseIf e.KeyValue = Keys.Insert Then
                 changesign()
-            ElseIf e.KeyValue = 76 And Me.Width = 580 Or e.KeyCode = Keys.L And Me.Width = 865 Then
+            ElseIf e.KeyValue = Keys.L And Me.Width = 580 Or e.KeyCode = Keys.L And Me.Width = 865 Then
                 shlog()
             End If
         End If
@@ -194,11 +193,11 @@ Partial Public Class calculator
     Private Sub Button36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
         If ListBox1.SelectedItem Is Nothing Then
             If My.Settings.Language = "English" Then
-                MsgBox("No value found", 0, )
+                MsgBox("No value found")
             ElseIf My.Settings.Language = "French" Then
-                MsgBox("Valeur non trouvée", 0, )
+                MsgBox("Valeur non trouvée")
             ElseIf My.Settings.Language = "Norsk" Then
-                MsgBox("Ingen verdi funnet", 0, )
+                MsgBox("Ingen verdi funnet")
             End If
         Else
             ' Remove works by value and duplicates are allowed, so an equal entry earlier in the
@@ -288,27 +287,27 @@ Partial Public Class calculator
     Private Sub addres()
         If TextBox3.Text = "" Then
             If My.Settings.Language = "English" Then
-                MsgBox("No value found", 0, )
+                MsgBox("No value found")
             ElseIf My.Settings.Language = "French" Then
-                MsgBox("Valeur non trouvée", 0, )
+                MsgBox("Valeur non trouvée")
             ElseIf My.Settings.Language = "Norsk" Then
-                MsgBox("Ingen verdi funnet", 0, )
+                MsgBox("Ingen verdi funnet")
             End If
         Else
             ' Contains compares against the text, so "5" and "5.0" count as different values.
             If ListBox1.Items.Contains(TextBox3.Text) Then
                 If My.Settings.Language = "English" Then
-                    ' 0 + 4 gives Yes/No buttons. If Language matches none of the three names, no
-                    ' question is asked and the duplicate is not added.
-                    If MsgBox("Value already entered." & vbCrLf & "Would like to re-enter it", 0 + 4) = MsgBoxResult.Yes Then
+                    ' If Language matches none of the three names, no question is asked and the
+                    ' duplicate is not added.
+                    If MsgBox("Value already entered." & vbCrLf & "Would like to re-enter it", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox3.Text)
                     End If
                 ElseIf My.Settings.Language = "French" Then
-                    If MsgBox("Valeur déjà ajoutée." & vbCrLf & "Voulez-vous l'ajouter comme même?", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Valeur déjà ajoutée." & vbCrLf & "Voulez-vous l'ajouter comme même?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox3.Text)
                     End If
                 ElseIf My.Settings.Language = "Norsk" Then
-                    If MsgBox("Verdi allerede skrevet." & vbCrLf & "Vil du skrive det på nytt?", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Verdi allerede skrevet." & vbCrLf & "Vil du skrive det på nytt?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox3.Text)
                     End If
                 End If
@@ -321,24 +320,24 @@ Partial Public Class calculator
     Private Sub addsec()
         If TextBox2.Text = "" Then
             If My.Settings.Language = "English" Then
-                MsgBox("No value found", 0, )
+                MsgBox("No value found")
             ElseIf My.Settings.Language = "French" Then
-                MsgBox("Valeur non trouvée", 0, )
+                MsgBox("Valeur non trouvée")
             ElseIf My.Settings.Language = "Norsk" Then
-                MsgBox("Ingen verdi funnet", 0, )
+                MsgBox("Ingen verdi funnet")
             End If
         Else
             If ListBox1.Items.Contains(TextBox2.Text) Then
                 If My.Settings.Language = "English" Then
-                    If MsgBox("Value already entered." & vbCrLf & "Would like to re-enter it", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Value already entered." & vbCrLf & "Would like to re-enter it", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox2.Text)
                     End If
                 ElseIf My.Settings.Language = "French" Then
-                    If MsgBox("Valeur déjà ajoutée." & vbCrLf & "Voulez-vous l'ajouter comme même?", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Valeur déjà ajoutée." & vbCrLf & "Voulez-vous l'ajouter comme même?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox2.Text)
                     End If
                 ElseIf My.Settings.Language = "Norsk" Then
-                    If MsgBox("Verdi allerede skrevet." & vbCrLf & "Vil du skrive det på nytt?", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Verdi allerede skrevet." & vbCrLf & "Vil du skrive det på nytt?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox2.Text)
                     End If
                 End If
@@ -351,24 +350,24 @@ Partial Public Class calculator
     Private Sub addfrst()
         If TextBox1.Text = "" Then
             If My.Settings.Language = "English" Then
-                MsgBox("No value found", 0, )
+                MsgBox("No value found")
             ElseIf My.Settings.Language = "French" Then
-                MsgBox("Valeur non trouvée", 0, )
+                MsgBox("Valeur non trouvée")
             ElseIf My.Settings.Language = "Norsk" Then
-                MsgBox("Ingen verdi funnet", 0, )
+                MsgBox("Ingen verdi funnet")
             End If
         Else
             If ListBox1.Items.Contains(TextBox1.Text) Then
                 If My.Settings.Language = "English" Then
-                    If MsgBox("Value already entered." & vbCrLf & "Would like to re-enter it", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Value already entered." & vbCrLf & "Would like to re-enter it", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox1.Text)
                     End If
                 ElseIf My.Settings.Language = "French" Then
-                    If MsgBox("Valeur déjà ajoutée." & vbCrLf & "Voulez-vous l'ajouter comme même?", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Valeur déjà ajoutée." & vbCrLf & "Voulez-vous l'ajouter comme même?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox1.Text)
                     End If
                 ElseIf My.Settings.Language = "Norsk" Then
-                    If MsgBox("Verdi allerede skrevet." & vbCrLf & "Vil du skrive det på nytt?", 0 + 4) = MsgBoxResult.Yes Then
+                    If MsgBox("Verdi allerede skrevet." & vbCrLf & "Vil du skrive det på nytt?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListBox1.Items.Add(TextBox1.Text)
                     End If
                 End If
