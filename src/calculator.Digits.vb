@@ -583,13 +583,13 @@ Partial Public Class calculator
             If sym.Text = "+" Then
                 ' The Double result is turned into text using the current culture, which
                 ' calculator_Load sets to the invariant one, when it is put into the box.
-                TextBox1.Text = Val(My.Settings.val1 + My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 + My.Settings.val2
             ElseIf sym.Text = "-" Then
-                TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 - My.Settings.val2
             ElseIf sym.Text = "x" Then
-                TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 * My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
-                TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 / My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 ' Division by zero shows the message in the chosen language and leaves the
                 ' operands and symbol unchanged, so the user can fix the divisor. A language other

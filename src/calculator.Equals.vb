@@ -76,13 +76,13 @@ Partial Public Class calculator
                 ' The operator label must be exactly "+", "-", "x" or "/", and the multiply sign
                 ' is the letter x. Any other text leaves the result box untouched.
                 If sym.Text = "+" Then
-                    TextBox3.Text = Val(My.Settings.val1 + My.Settings.val2)
+                    TextBox3.Text = My.Settings.val1 + My.Settings.val2
                 End If
                 If sym.Text = "-" Then
-                    TextBox3.Text = Val(My.Settings.val1 - My.Settings.val2)
+                    TextBox3.Text = My.Settings.val1 - My.Settings.val2
                 End If
                 If sym.Text = "x" Then
-                    TextBox3.Text = Val(My.Settings.val1 * My.Settings.val2)
+                    TextBox3.Text = My.Settings.val1 * My.Settings.val2
                 End If
                 ' A zero divisor is caught here instead of dividing. The result box shows MATH
                 ' ERROR, and the jump to Final still logs the attempt and resets the state like a
@@ -99,7 +99,7 @@ Partial Public Class calculator
                     GoTo Final
                 End If
                 If sym.Text = "/" And My.Settings.val2 <> 0 Then
-                    TextBox3.Text = Val(My.Settings.val1 / My.Settings.val2)
+                    TextBox3.Text = My.Settings.val1 / My.Settings.val2
                 End If
             Catch ex As Exception
                 If My.Settings.Language = "English" Then

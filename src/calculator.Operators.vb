@@ -38,13 +38,13 @@ Partial Public Class calculator
             ' overwritten with the answer before the history line is built.
             result = My.Settings.val1 ' DEBUG!
             If sym.Text = "+" Then
-                TextBox1.Text = Val(My.Settings.val1 + My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 + My.Settings.val2
             ElseIf sym.Text = "-" Then
-                TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 - My.Settings.val2
             ElseIf sym.Text = "x" Then
-                TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 * My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
-                TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 / My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 ' The zero check compares the value of TextBox2, so "0.0" takes this branch too.
                 If My.Settings.Language = "English" Then
@@ -135,13 +135,13 @@ Partial Public Class calculator
             My.Settings.val2 = Val(TextBox2.Text)
             result = My.Settings.val1 ' DEBUG!
             If sym.Text = "+" Then
-                TextBox1.Text = Val(My.Settings.val1 + My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 + My.Settings.val2
             ElseIf sym.Text = "-" Then
-                TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 - My.Settings.val2
             ElseIf sym.Text = "x" Then
-                TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 * My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
-                TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 / My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 If My.Settings.Language = "English" Then
                     MsgBox("Cannot divide by zero!", MsgBoxStyle.Critical)
@@ -226,13 +226,13 @@ Partial Public Class calculator
             My.Settings.val2 = Val(TextBox2.Text)
             result = My.Settings.val1 ' DEBUG!
             If sym.Text = "+" Then
-                TextBox1.Text = Val(My.Settings.val1 + My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 + My.Settings.val2
             ElseIf sym.Text = "-" Then
-                TextBox1.Text = Val(My.Settings.val1 - My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 - My.Settings.val2
             ElseIf sym.Text = "x" Then
-                TextBox1.Text = Val(My.Settings.val1 * My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 * My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 <> 0 Then
-                TextBox1.Text = Val(My.Settings.val1 / My.Settings.val2)
+                TextBox1.Text = My.Settings.val1 / My.Settings.val2
             ElseIf sym.Text = "/" And My.Settings.val2 = 0 Then
                 If My.Settings.Language = "English" Then
                     MsgBox("Cannot divide by zero!", MsgBoxStyle.Critical)

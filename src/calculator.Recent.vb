@@ -325,58 +325,58 @@ Partial Public Class calculator
             ' lbl1 and lbl2 choose which field takes typed digits. Digits stop once that field
             ' holds 28 characters. "." goes through docomma.
             If TextBox1.TextLength < 28 And My.Settings.lbl1 = True Then
-                If CStr(e.KeyChar) = "0" Then
+                If e.KeyChar = "0" Then
                     dozero()
-                ElseIf CStr(e.KeyChar) = "1" Then
+                ElseIf e.KeyChar = "1" Then
                     doone()
-                ElseIf CStr(e.KeyChar) = "2" Then
+                ElseIf e.KeyChar = "2" Then
                     dotwo()
-                ElseIf CStr(e.KeyChar) = "3" Then
+                ElseIf e.KeyChar = "3" Then
                     dothree()
-                ElseIf CStr(e.KeyChar) = "4" Then
+                ElseIf e.KeyChar = "4" Then
                     dofour()
-                ElseIf CStr(e.KeyChar) = "5" Then
+                ElseIf e.KeyChar = "5" Then
                     dofive()
-                ElseIf CStr(e.KeyChar) = "6" Then
+                ElseIf e.KeyChar = "6" Then
                     dosix()
-                ElseIf CStr(e.KeyChar) = "7" Then
+                ElseIf e.KeyChar = "7" Then
                     doseven()
-                ElseIf CStr(e.KeyChar) = "8" Then
+                ElseIf e.KeyChar = "8" Then
                     doeight()
-                ElseIf CStr(e.KeyChar) = "9" Then
+                ElseIf e.KeyChar = "9" Then
                     donine()
-                ElseIf CStr(e.KeyChar) = "." Then
+                ElseIf e.KeyChar = "." Then
                     docomma()
                 End If
             End If
             If TextBox2.TextLength < 28 And My.Settings.lbl2 = True Then
-                If CStr(e.KeyChar) = "0" Then
+                If e.KeyChar = "0" Then
                     dozero()
-                ElseIf CStr(e.KeyChar) = "1" Then
+                ElseIf e.KeyChar = "1" Then
                     doone()
-                ElseIf CStr(e.KeyChar) = "2" Then
+                ElseIf e.KeyChar = "2" Then
                     dotwo()
-                ElseIf CStr(e.KeyChar) = "3" Then
+                ElseIf e.KeyChar = "3" Then
                     dothree()
-                ElseIf CStr(e.KeyChar) = "4" Then
+                ElseIf e.KeyChar = "4" Then
                     dofour()
-                ElseIf CStr(e.KeyChar) = "5" Then
+                ElseIf e.KeyChar = "5" Then
                     dofive()
-                ElseIf CStr(e.KeyChar) = "6" Then
+                ElseIf e.KeyChar = "6" Then
                     dosix()
-                ElseIf CStr(e.KeyChar) = "7" Then
+                ElseIf e.KeyChar = "7" Then
                     doseven()
-                ElseIf CStr(e.KeyChar) = "8" Then
+                ElseIf e.KeyChar = "8" Then
                     doeight()
-                ElseIf CStr(e.KeyChar) = "9" Then
+                ElseIf e.KeyChar = "9" Then
                     donine()
-                ElseIf CStr(e.KeyChar) = "." Then
+                ElseIf e.KeyChar = "." Then
                     docomma()
                 End If
             End If
             ' "=" is checked outside both length guards, so it still evaluates when the field is
             ' full.
-            If CStr(e.KeyChar) = "=" Then
+            If e.KeyChar = "=" Then
                 doeq()
             End If
         End If
